@@ -234,7 +234,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\VentasCysator.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -249,7 +249,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Poo.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -265,7 +265,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\PlatOrd.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -298,7 +298,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Albaceteapi.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -333,7 +333,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Cysatorapi.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -349,7 +349,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\talvavik.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -365,7 +365,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\jzmilalor.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -381,7 +381,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\drabeto.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -397,7 +397,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Madre.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -413,7 +413,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Madreapi.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -429,7 +429,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Belvaren.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -445,7 +445,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\Loc-Alcalá.exe", Application.StartupPath & "\AlqCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Loc-Alcalá.exe")
-                File.Copy(Application.StartupPath & "\Alquileres.exe", Application.StartupPath & "\Loc-Alcalá.exe")
+                File.Copy(Application.StartupPath & "\Belvarenapi.exe", Application.StartupPath & "\Loc-Alcalá.exe")
             End If
             Shell(Application.StartupPath & "\Loc-Alcalá.exe", AppWinStyle.MinimizedFocus)
 
@@ -556,7 +556,7 @@ Public Class Form1
             Else
                 File.Copy(Application.StartupPath & "\MP-Ventas-Madre-Caltavel-Belvaren.exe", Application.StartupPath & "\MilaraCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\MP-Ventas-Madre-Caltavel-Belvaren.exe")
-                File.Copy(Application.StartupPath & "\Ixtarel.exe", Application.StartupPath & "\MP-Ventas-Madre-Caltavel-Belvaren.exe")
+                File.Copy(Application.StartupPath & "\alcplast.exe", Application.StartupPath & "\MP-Ventas-Madre-Caltavel-Belvaren.exe")
             End If
             Shell(Application.StartupPath & "\MP-Ventas-Madre-Caltavel-Belvaren.exe", AppWinStyle.MinimizedFocus)
 
