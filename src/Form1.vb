@@ -592,15 +592,15 @@ Public Class Form1
             Shell(Application.StartupPath & "\Ventas-Madre.exe", AppWinStyle.MinimizedFocus)
 
         ElseIf File.Exists(Application.StartupPath & "\fenvelia.exe") Then
-            If File.Exists(Application.StartupPath & "\drabeto.exe") Then
+            If File.Exists(Application.StartupPath & "\VtsMdrCmbjEj.exe") Then
                 If File.Exists(Application.StartupPath & "\TmpRfApCmbjEj.exe") Then
                     File.Delete(Application.StartupPath & "\TmpRfApCmbjEj.exe")
                     File.Delete(Application.StartupPath & "\Ventas-Madre.exe")
-                    File.Copy(Application.StartupPath & "\drabeto.exe", Application.StartupPath & "\Ventas-Madre.exe")
-                    File.Delete(Application.StartupPath & "\drabeto.exe")
+                    File.Copy(Application.StartupPath & "\VtsMdrCmbjEj.exe", Application.StartupPath & "\Ventas-Madre.exe")
+                    File.Delete(Application.StartupPath & "\VtsMdrCmbjEj.exe")
                 End If
             Else
-                File.Copy(Application.StartupPath & "\Ventas-Madre.exe", Application.StartupPath & "\drabeto.exe")
+                File.Copy(Application.StartupPath & "\Ventas-Madre.exe", Application.StartupPath & "\VtsMdrCmbjEj.exe")
                 File.Delete(Application.StartupPath & "\Ventas-Madre.exe")
                 File.Copy(Application.StartupPath & "\fenvelia.exe", Application.StartupPath & "\Ventas-Madre.exe")
             End If

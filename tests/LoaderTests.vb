@@ -16,12 +16,14 @@ Module LoaderTests
         Check("missing program leaves the folder unchanged and launches nothing", "main.exe=new", "main.exe=new")
         Check("a later branch installs its own update file", "Loc-Alcalá.exe=old VentasCysator.exe=new",
               "AlqCmbjEj.exe=old Loc-Alcalá.exe=new VentasCysator.exe=new ran.txt=new")
+        Check("a backup is no other branch's update file on the next start", "Ventas-Madre.exe=old fenvelia.exe=new Loc-Alcalá.exe=alc",
+              "Loc-Alcalá.exe=alc Ventas-Madre.exe=new VtsMdrCmbjEj.exe=old fenvelia.exe=new ran.txt=new+new", 2)
         Console.WriteLine(Passed & " passed, " & Failed & " failed")
         Return If(Failed = 0, 0, 1)
     End Function
 
-    ' Builds the folder from "name=tag" pairs, runs the loader there and compares the folder after.
-    Sub Check(name As String, programs As String, expected As String)
+    ' Builds the folder from "name=tag" pairs, starts the loader there and compares the folder after.
+    Sub Check(name As String, programs As String, expected As String, Optional starts As Integer = 1)
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CambiarEjecutable.exe"), Path.Combine(folder, "CambiarEjecutable.exe"))
@@ -32,10 +34,12 @@ Module LoaderTests
         Next
         Dim start As New ProcessStartInfo("xvfb-run", "-a env MONO_IOMAP=all mono CambiarEjecutable.exe") With {
             .WorkingDirectory = folder, .UseShellExecute = False}
-        Using loader = Process.Start(start)
-            If Not loader.WaitForExit(60000) Then loader.Kill()
-        End Using
-        Threading.Thread.Sleep(1000) ' Shell does not wait for the program it starts
+        For i = 1 To starts
+            Using loader = Process.Start(start)
+                If Not loader.WaitForExit(60000) Then loader.Kill()
+            End Using
+            Threading.Thread.Sleep(1000) ' Shell does not wait for the program it starts
+        Next
         Dim actual = String.Join(" ", State(folder))
         Directory.Delete(folder, True)
         If actual = expected Then
